@@ -325,6 +325,12 @@ Public Class 譜面確認と移調
             Next
             MyDataGridViews(i).DataSource = dt
 
+            ' Mono throws where .NET clamps a Width below MinimumWidth (5), so the minimum is
+            ' lowered to let the 2-wide columns below keep their width.
+            For k = 0 To LLC(i)
+                MyDataGridViews(i).Columns(k).MinimumWidth = 2
+            Next
+
             ' The three branches differ only in which bars they walk. k walks the grid columns in
             ' the same order LC counted them, so the columns set here must stay in step with the
             ' "+ 3" above or Columns(k) runs past the grid.
