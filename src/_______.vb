@@ -600,11 +600,11 @@ Public Class 譜面確認と移調
                     ' bar's opening column.
                     If IsDBNull(MyDataGridViews(i).Item(2, 4).Value) = True And IsDBNull(MyDataGridViews(i).Item(2, 5).Value) = True And IsDBNull(MyDataGridViews(i).Item(2, 6).Value) = True Then
                         ' Walks the previous grid from its last column back to column 1. It stops
-                        ' at the first column with something in rows 4 to 6 whose chord is not the
-                        ' bar-line marker "|".
+                        ' at the first column with something in rows 4 to 6 whose chord is a real
+                        ' chord: neither empty nor the bar-line marker "|".
                         For j = 0 To LLC(i - 1) - 1
                             If IsDBNull(MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 4).Value) = False Or IsDBNull(MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 5).Value) = False Or IsDBNull(MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 6).Value) = False Then
-                                If MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 4).Value <> "|" Then
+                                If IsDBNull(MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 4).Value) = False AndAlso MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 4).Value <> "|" Then
                                     MyDataGridViews(i).Item(2, 4).Value = MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 4).Value
                                     MyDataGridViews(i).Item(2, 5).Value = MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 5).Value
                                     MyDataGridViews(i).Item(2, 6).Value = MyDataGridViews(i - 1).Item(LLC(i - 1) - j, 6).Value
@@ -1144,10 +1144,10 @@ Public Class 譜面確認と移調
             Tm = 100
 
             ' This value, not the one from the menu handlers, decides when printing stops.
-            ' Example: LLN 20 gives 13 Mod 8 = 5, so 13 \ 9 + 2 = 3 pages.
+            ' Example: LLN 20 gives 13 Mod 9 = 4, so 13 \ 9 + 2 = 3 pages.
             If LLN <= 7 Then
                 EndPage = 1
-            ElseIf (LLN - 7) Mod 8 = 0 Then
+            ElseIf (LLN - 7) Mod 9 = 0 Then
                 EndPage = ((LLN - 7) \ 9) + 1
             Else
                 EndPage = ((LLN - 7) \ 9) + 2
@@ -1188,7 +1188,7 @@ Public Class 譜面確認と移調
             If NumericUpDown1.Value <> 0 Then
                 e.Graphics.DrawString("移調後のキー ＝", New Font("Arial", 10), Brushes.Black, Lm + 250, Tm + 70)
                 e.Graphics.DrawString(Label8.Text, New Font("Arial", 14, FontStyle.Bold), Brushes.Black, Lm + 370, Tm + 65)
-                e.Graphics.DrawString("（基準キー ＝ " & OKey & "、移調量 ＝ +" & NumericUpDown1.Value & "）", New Font("Arial", 10), Brushes.Black, Lm + 430, Tm + 70)
+                e.Graphics.DrawString("（基準キー ＝ " & OKey & "、移調量 ＝ " & Format(NumericUpDown1.Value, "+0;-0") & "）", New Font("Arial", 10), Brushes.Black, Lm + 430, Tm + 70)
 
             Else
                 e.Graphics.DrawString("（基準キー ＝ " & OKey & "）", New Font("Arial", 10), Brushes.Black, Lm + 430, Tm + 70)
@@ -1287,7 +1287,7 @@ Public Class 譜面確認と移調
                                 ' The lyric is centred over a 23-wide slot. It sits 5 further left
                                 ' when chord and lyric are both one character. Example: a lyric 11
                                 ' wide lands at Lm + 9 + 6 = Lm + 15.
-                                If MyDataGridViews(i).Item(k, 4).Value.length = 1 And MyDataGridViews(i).Item(k, 5).Value.length = 1 Then
+                                If MyDataGridViews(i).Item(k, 4).Value.ToString.Length = 1 And MyDataGridViews(i).Item(k, 5).Value.length = 1 Then
                                     e.Graphics.DrawString(MyDataGridViews(i).Item(k, 5).Value, New Font("Arial", 7), Brushes.Black, Lm + 4 + (23 - sz3.Width) / 2, Tm + 51)
                                 Else
 
@@ -1442,7 +1442,7 @@ Public Class 譜面確認と移調
                                 Dim font3 As Font = New Font("Arial", 7)
                                 Dim sz3 As Size = TextRenderer.MeasureText(gp, MyDataGridViews(i).Item(k, 5).Value, font3)
 
-                                If MyDataGridViews(i).Item(k, 4).Value.length = 1 And MyDataGridViews(i).Item(k, 5).Value.length = 1 Then
+                                If MyDataGridViews(i).Item(k, 4).Value.ToString.Length = 1 And MyDataGridViews(i).Item(k, 5).Value.length = 1 Then
                                     e.Graphics.DrawString(MyDataGridViews(i).Item(k, 5).Value, New Font("Arial", 7), Brushes.Black, Lm + 4 + (23 - sz3.Width) / 2, Tm + 51)
                                 Else
 
