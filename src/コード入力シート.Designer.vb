@@ -86,7 +86,6 @@ Partial Class コード入力シート
         'View_EnToolStripMenuItem
         '
         Me.View_EnToolStripMenuItem.Name = "View_EnToolStripMenuItem"
-        Me.View_EnToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.K), System.Windows.Forms.Keys)
         Me.View_EnToolStripMenuItem.Size = New System.Drawing.Size(224, 22)
         Me.View_EnToolStripMenuItem.Text = "譜面確認と移調"
         '

@@ -13,6 +13,7 @@ Public MustInherit Class FormsTest
     Public Shared Function NewSheet(bars As Integer, perLine As Integer, key As String) As コード入力シート
         Module1.BarMax = 0
         Module1.ALMT = 0
+        Module1.INDT = 0
         Dim sheet As New コード入力シート
         sheet.Show()
         sheet.NumericUpDown2.Value = Beats
