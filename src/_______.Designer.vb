@@ -284,9 +284,9 @@ Partial Class 譜面確認と移調
         Me.Label11.Location = New System.Drawing.Point(351, 58)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(45, 17)
-        Me.Label11.UseCompatibleTextRendering = True
         Me.Label11.TabIndex = 128
         Me.Label11.Text = "P.Key"
+        Me.Label11.UseCompatibleTextRendering = True
         '
         'Label2
         '
@@ -307,9 +307,9 @@ Partial Class 譜面確認と移調
         Me.Label6.Location = New System.Drawing.Point(185, 57)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(47, 17)
-        Me.Label6.UseCompatibleTextRendering = True
         Me.Label6.TabIndex = 126
         Me.Label6.Text = "O.Key"
+        Me.Label6.UseCompatibleTextRendering = True
         '
         'Label5
         '
@@ -320,9 +320,9 @@ Partial Class 譜面確認と移調
         Me.Label5.Location = New System.Drawing.Point(542, 57)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(37, 17)
-        Me.Label5.UseCompatibleTextRendering = True
         Me.Label5.TabIndex = 125
         Me.Label5.Text = "Velo"
+        Me.Label5.UseCompatibleTextRendering = True
         '
         'TextBox3
         '
