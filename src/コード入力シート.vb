@@ -90,7 +90,6 @@ Public Class コード入力シート
         For j = 0 To col
             DGV1.Columns(j).Width = 12
             DGV1.Columns(j).ReadOnly = True
-            DGV1.Columns(j).SortMode = DataGridViewColumnSortMode.NotSortable
             For l = 0 To 6
                 DGV1.Item(j, l).Value = Data1(j, l)
             Next l
