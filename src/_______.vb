@@ -1113,9 +1113,13 @@ Public Class 譜面確認と移調
 
         PrintDialog1.Document = PrintDocument1
         PrintDialog1.AllowSomePages = True
+        Dim Printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         Dim Result As DialogResult = Me.PrintDialog1.ShowDialog()
         '（6）「印刷」ボタンがクリックされたときの処理
         If Result = Windows.Forms.DialogResult.OK Then
+            ' Mono's PrintDialog wraps the controller in a status dialog, whose hidden form outlives
+            ' the print and through which a later preview would print. .NET leaves it as it was.
+            PrintDocument1.PrintController = Printer
             PrintDocument1.Print()
         End If
 
@@ -1138,6 +1142,13 @@ Public Class 譜面確認と移調
         ' the screen's units.
         Dim gp As Graphics = Me.CreateGraphics
         Dim sz As Size
+
+        ' Mono's printer graphics places a display unit (1/100 in) as a point (1/72 in), so the
+        ' page is scaled back to the preview's size; set, not added, as every page gets the same
+        ' Graphics. .NET's printer and every preview need none.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.Transform = New System.Drawing.Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
+        End If
 
         If CPage = 1 Then
 
@@ -1559,6 +1570,7 @@ Public Class 譜面確認と移調
         Dim pw As Integer = Screen.PrimaryScreen.Bounds.Width
 
         PrintPreviewDialog1.Document = PrintDocument1
+        Dim Printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
 
         With PrintPreviewDialog1
             ' The preview is 700 × 950 at 75 % zoom, centred horizontally on the primary screen at
@@ -1569,6 +1581,13 @@ Public Class 譜面確認と移調
             .PrintPreviewControl.Zoom = 0.75
             .ShowDialog()
         End With
+
+        ' Mono's preview keeps its own controller in the document and leaves its hidden status
+        ' form open, which would keep the program running with no window. .NET does neither.
+        PrintDocument1.PrintController = Printer
+        For i = Application.OpenForms.Count - 1 To 0 Step -1
+            If Application.OpenForms(i).Name = "PrintingDialog" Then Application.OpenForms(i).Dispose()
+        Next
 
     End Sub
 

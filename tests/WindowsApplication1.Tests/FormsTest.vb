@@ -46,7 +46,8 @@ Public MustInherit Class FormsTest
 
     ''' <summary>
     ''' Runs the action; the first modal form it opens is handed to look, then closed with the
-    ''' button that gives result. Returns what look returned.
+    ''' button that gives result, or is labelled so (Mono's print dialog sets its result in its
+    ''' OK button's own handler). Returns what look returned.
     ''' </summary>
     Public Shared Function Answer(Of T)(result As DialogResult, action As Action, look As Func(Of Form, T)) As T
         Dim seen As T = Nothing
@@ -57,7 +58,7 @@ Public MustInherit Class FormsTest
                 If done OrElse dialog Is Nothing OrElse Not dialog.Visible Then Return
                 done = True
                 seen = look(dialog)
-                Dim button = Buttons(dialog).FirstOrDefault(Function(b) b.DialogResult = result)
+                Dim button = Buttons(dialog).FirstOrDefault(Function(b) b.DialogResult = result OrElse b.Text = result.ToString())
                 If button IsNot Nothing Then button.PerformClick() Else dialog.DialogResult = result
             End Sub
         AddHandler Application.Idle, idle
@@ -68,6 +69,23 @@ Public MustInherit Class FormsTest
         End Try
         Assert.True(done, "no dialog opened")
         Return seen
+    End Function
+
+    ''' <summary>
+    ''' ファイル → 印刷プレビュー, closed once the preview has drawn its pages. Returns how many pages
+    ''' PrintPage gave it.
+    ''' </summary>
+    Public Shared Function Preview(view As 譜面確認と移調) As Integer
+        Dim pages = 0
+        AddHandler view.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        Return Answer(DialogResult.Cancel, Sub() view.PrintPreviewToolStripMenuItem1.PerformClick(),
+               Function(f)
+                   Dim until = Now.AddSeconds(10)
+                   While pages = 0 AndAlso Now < until
+                       Application.DoEvents()
+                   End While
+                   Return pages
+               End Function)
     End Function
 
     Public Shared Function Buttons(c As Control) As IEnumerable(Of Button)

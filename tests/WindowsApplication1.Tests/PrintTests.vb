@@ -37,17 +37,54 @@ Public Class PrintTests
     <Fact>
     Public Sub PreviewShowsThePages()
         Dim view = ViewOfSystems(16)
-        Dim pages = 0
-        AddHandler view.PrintDocument1.PrintPage, Sub(s, e) pages += 1
-        Dim shown = Answer(DialogResult.Cancel, Sub() view.PrintPreviewToolStripMenuItem1.PerformClick(),
-               Function(f)
-                   Dim until = Now.AddSeconds(10)
-                   While pages = 0 AndAlso Now < until
-                       Application.DoEvents()
-                   End While
-                   Return pages
-               End Function)
-        Assert.Equal(2, shown)
+        Assert.Equal(2, Preview(view))
+    End Sub
+
+    ''' <summary>
+    ''' Stands for the printer: counts the jobs that reach it.
+    ''' </summary>
+    Private Class Printer
+        Inherits PreviewPrintController
+        Public Jobs As Integer
+
+        Public Overrides Sub OnStartPrint(document As PrintDocument, e As PrintEventArgs)
+            Jobs += 1
+            MyBase.OnStartPrint(document, e)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ThePreviewSendsNothingToThePrinterAndAPrintAfterItDoes()
+        Dim view = ViewOfSystems(8)
+        Dim printer As New Printer
+        view.PrintDocument1.PrintController = printer
+
+        Answer(DialogResult.OK, Sub() view.PrintToolStripMenuItem.PerformClick(), Function(f) f.Text)
+        Assert.Equal(2, Preview(view))
+        Assert.Equal(1, printer.Jobs)
+        Answer(DialogResult.OK, Sub() view.PrintToolStripMenuItem.PerformClick(), Function(f) f.Text)
+        Assert.Equal(2, printer.Jobs)
+    End Sub
+
+    <Fact>
+    Public Sub ThePrintedPagesKeepThePreviewsPlaces()
+        Dim view = ViewOfSystems(8)
+        Dim file = IO.Path.GetTempFileName()
+        view.PrintDocument1.PrinterSettings.PrintToFile = True
+        view.PrintDocument1.PrinterSettings.PrintFileName = file
+        Answer(DialogResult.OK, Sub() view.PrintSettingsToolStripMenuItem.PerformClick(), Function(f) f.Text)
+
+        ' cairo's PostScript gives each page the box, in points, of what is drawn on it.
+        Dim boxes = IO.File.ReadAllLines(file).Where(Function(l) l.StartsWith("%%PageBoundingBox:")).ToArray()
+        IO.File.Delete(file)
+        Assert.Equal(2, boxes.Length)
+        For Each box In boxes
+            Dim edges = box.Split(" "c).Skip(1).Select(AddressOf Integer.Parse).ToArray()
+            ' The left margin, 100 (1/100 in), at 72 pt as in the preview, and nothing past the
+            ' right edge of the A4 page (595 pt).
+            Assert.InRange(edges(0), 72, 75)
+            Assert.InRange(edges(2), 100, 594)
+        Next
     End Sub
 
     <Fact>
