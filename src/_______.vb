@@ -47,8 +47,8 @@ Public Class 譜面確認と移調
 
         Label8.ForeColor = ColorTranslator.FromOle(RGB(0, 176, 0))
 
-        RadioButton3.Checked = True
-        RadioButton4.Checked = False
+        RadioButton3.Checked = (ALMT <> 2)
+        RadioButton4.Checked = (ALMT = 2)
 
         CT_PlusS(0, 0) = "C"
         CT_PlusS(0, 1) = "C♯"
@@ -173,7 +173,7 @@ Public Class 譜面確認と移調
         If TD = True Then
             Label7.Visible = True
             Label5.Visible = True
-            If Label5.Text <> "" Then
+            If RTempo1 <> 0 Then
                 Label5.Text = RTempo1
             Else
                 Label5.Text = "指定なし"
@@ -1103,7 +1103,7 @@ Public Class 譜面確認と移調
 
         If LLN <= 7 Then
             EndPage = 1
-        ElseIf (LLN - 6) Mod 8 = 0 Then
+        ElseIf (LLN - 7) Mod 9 = 0 Then
             EndPage = ((LLN - 7) \ 9) + 1
         Else
             EndPage = ((LLN - 7) \ 9) + 2
@@ -1165,7 +1165,7 @@ Public Class 譜面確認と移調
             End If
 
             Dim font1 As Font = New Font("Times New Roman", 9)
-            sz = TextRenderer.MeasureText(gp, Mcomposer, font1)
+            sz = TextRenderer.MeasureText(gp, "作曲者: " & Mcomposer, font1)
 
             If TextBox1.Text <> "" Then
                 TBLL = TextBox1.Lines.Length
@@ -1524,10 +1524,16 @@ Public Class 譜面確認と移調
 
         End If
 
-        ' CPage survives between PrintPage calls, so every print or preview entry point must set
-        ' it back to 1 first.
+        ' CPage survives between PrintPage calls; BeginPrint sets it back to 1 for each print or
+        ' preview.
         CPage = CPage + 1
 
+        gp.Dispose()
+
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        CPage = 1
     End Sub
 
     Private Sub PrintSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintSettingsToolStripMenuItem.Click
@@ -1557,7 +1563,7 @@ Public Class 譜面確認と移調
 
         If LLN <= 7 Then
             EndPage = 1
-        ElseIf (LLN - 7) Mod 8 = 0 Then
+        ElseIf (LLN - 7) Mod 9 = 0 Then
             EndPage = ((LLN - 7) \ 9) + 1
         Else
             EndPage = ((LLN - 7) \ 9) + 2

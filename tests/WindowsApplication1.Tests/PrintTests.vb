@@ -38,6 +38,12 @@ Public Class PrintTests
     Public Sub PreviewShowsThePages()
         Dim view = ViewOfSystems(16)
         Assert.Equal(2, Preview(view))
+
+        ' The preview window's print button prints the same document again.
+        Dim memory As New PreviewPrintController
+        view.PrintDocument1.PrintController = memory
+        view.PrintDocument1.Print()
+        Assert.Equal(2, memory.GetPreviewPageInfo().Length)
     End Sub
 
     ''' <summary>

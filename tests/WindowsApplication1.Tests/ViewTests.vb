@@ -68,6 +68,13 @@ Public Class ViewTests
         Assert.Equal(2, systems.Length)
         Assert.Equal(CInt((970 - systems(0).Width) / 2), systems(0).Location.X)
         Assert.Equal(0, view.NumericUpDown2.Value)
+
+        ' The view opened again shows the centred layout it was left in, and keeps it.
+        view.ChordSheetCreation_EnToolStripMenuItem.PerformClick()
+        view = HandOver(Application.OpenForms.OfType(Of コード入力シート)().Single())
+        Assert.True(view.RadioButton4.Checked)
+        view.Button1.PerformClick()
+        Assert.Equal(CInt((970 - Grids(view)(0).Width) / 2), Grids(view)(0).Location.X)
     End Sub
 
     <Fact>
