@@ -342,12 +342,12 @@ Public Class 譜面確認と移調
 
                 For j = 1 To BarMax
 
-                    MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 2
                     k = k + 1
 
-                    For l = 1 To BarMaxBeat(j) 'Delta1
+                    For l = 1 To BarMaxBeat(j)
 
-                        MyDataGridViews(i).Columns(k).Width = 35 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 35
                         If l = 1 Then
                             ' Within a bar, row 1 is left-aligned on the first beat, right-aligned
                             ' on the last and centred in between.
@@ -364,16 +364,16 @@ Public Class 譜面確認と移調
 
                         k += 1
 
-                    Next l      'Delta1
+                    Next l
 
-                    MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 2
                     k += 1
-                    MyDataGridViews(i).Columns(k).Width = 5 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 5
 
                     ' Only the song's last bar gets a 7-wide bold closing column.
                     If j = BarMax Then
 
-                        MyDataGridViews(i).Columns(k).Width = 7 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 7
                         MyDataGridViews(i).Rows(5).DefaultCellStyle.Font = New System.Drawing.Font("MS UI Gothic", 7)
 
                         cstyleb.Font = New Font("MS UI Gothic", 9, FontStyle.Bold)
@@ -385,7 +385,7 @@ Public Class 譜面確認と移調
 
                     k += 1
 
-                Next j      'Delta1
+                Next j
 
             ElseIf i >= 1 And i < LLN Then
 
@@ -395,12 +395,12 @@ Public Class 譜面確認と移調
 
                 For j = 1 To BPL
 
-                    MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 2
                     k = k + 1
 
-                    For l = 1 To BarMaxBeat(BPL * (i - 1) + j) 'Delta1
+                    For l = 1 To BarMaxBeat(BPL * (i - 1) + j)
 
-                        MyDataGridViews(i).Columns(k).Width = 35 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 35
                         If l = 1 Then
                             MyDataGridViews(i).Item(k, 1).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                         ElseIf l = BarMaxBeat(BPL * (i - 1) + j) Then
@@ -414,11 +414,11 @@ Public Class 譜面確認と移調
                         MyDataGridViews(i).Item(k, 6).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
                         k += 1
-                    Next l      'Delta1
+                    Next l
 
-                    MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 2
                     k += 1
-                    MyDataGridViews(i).Columns(k).Width = 5 'Delta1
+                    MyDataGridViews(i).Columns(k).Width = 5
 
                     If j = BPL Then
                         MyDataGridViews(i).Rows(5).DefaultCellStyle.Font = New System.Drawing.Font("MS UI Gothic", 7)
@@ -426,7 +426,7 @@ Public Class 譜面確認と移調
 
                     k += 1
 
-                Next j      'Delta1
+                Next j
 
             ElseIf i = LLN Then
 
@@ -438,13 +438,13 @@ Public Class 譜面確認と移調
 
                     For j = 1 To BPL
 
-                        MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 2
                         k = k + 1
 
 
-                        For l = 1 To BarMaxBeat(BPL * (i - 1) + j) 'Delta1
+                        For l = 1 To BarMaxBeat(BPL * (i - 1) + j)
 
-                            MyDataGridViews(i).Columns(k).Width = 35 'Delta1
+                            MyDataGridViews(i).Columns(k).Width = 35
                             If l = 1 Then
                                 MyDataGridViews(i).Item(k, 1).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                             ElseIf l = BarMaxBeat(BPL * (i - 1) + j) Then
@@ -458,15 +458,15 @@ Public Class 譜面確認と移調
                             MyDataGridViews(i).Item(k, 6).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
                             k += 1
-                        Next l      'Delta1
+                        Next l
 
-                        MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 2
                         k += 1
-                        MyDataGridViews(i).Columns(k).Width = 5 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 5
 
                         If j = BPL Then
 
-                            MyDataGridViews(i).Columns(k).Width = 7 'Delta1
+                            MyDataGridViews(i).Columns(k).Width = 7
                             MyDataGridViews(i).Rows(5).DefaultCellStyle.Font = New Font("MS UI Gothic", 7)
                             cstyleb.Font = New Font("MS UI Gothic", 9, FontStyle.Bold)
                             MyDataGridViews(i).Columns(k).DefaultCellStyle = cstyleb
@@ -477,18 +477,18 @@ Public Class 譜面確認と移調
 
                         k += 1
 
-                    Next j      'Delta1
+                    Next j
 
                 Else
 
                     For j = 1 To BarMax Mod BPL
 
-                        MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 2
                         k = k + 1
 
-                        For l = 1 To BarMaxBeat(BPL * (i - 1) + j) 'Delta1
+                        For l = 1 To BarMaxBeat(BPL * (i - 1) + j)
 
-                            MyDataGridViews(i).Columns(k).Width = 35 'Delta1
+                            MyDataGridViews(i).Columns(k).Width = 35
                             If l = 1 Then
                                 MyDataGridViews(i).Item(k, 1).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                             ElseIf l = BarMaxBeat(BPL * (i - 1) + j) Then
@@ -502,11 +502,11 @@ Public Class 譜面確認と移調
                             MyDataGridViews(i).Item(k, 6).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
                             k += 1
-                        Next l      'Delta1
+                        Next l
 
-                        MyDataGridViews(i).Columns(k).Width = 2 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 2
                         k += 1
-                        MyDataGridViews(i).Columns(k).Width = 5 'Delta1
+                        MyDataGridViews(i).Columns(k).Width = 5
 
                         If j = BarMax Mod BPL Then
                             MyDataGridViews(i).Columns(k).Width = 7
@@ -520,7 +520,7 @@ Public Class 譜面確認と移調
 
                         k += 1
 
-                    Next j      'Delta1
+                    Next j
 
                 End If
 
@@ -1115,7 +1115,7 @@ Public Class 譜面確認と移調
         PrintDialog1.AllowSomePages = True
         Dim Printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         Dim Result As DialogResult = Me.PrintDialog1.ShowDialog()
-        '（6）「印刷」ボタンがクリックされたときの処理
+        '「印刷」ボタンがクリックされたときの処理
         If Result = Windows.Forms.DialogResult.OK Then
             ' Mono's PrintDialog wraps the controller in a status dialog, whose hidden form outlives
             ' the print and through which a later preview would print. .NET leaves it as it was.
@@ -1136,7 +1136,6 @@ Public Class 譜面確認と移調
         Dim Lm As Integer = PrintArea.Left
         Dim Tm As Integer = PrintArea.Top
         Dim Pw As Integer = PrintArea.Width
-        Dim Ph As Integer = PrintArea.Height
 
         ' Text is measured on the form's screen Graphics, not the printer's, so these sizes are in
         ' the screen's units.
@@ -1570,8 +1569,6 @@ Public Class 譜面確認と移調
         End If
 
         CPage = 1
-
-        Dim ph As Integer = Screen.PrimaryScreen.Bounds.Height
 
         Dim pw As Integer = Screen.PrimaryScreen.Bounds.Width
 
